@@ -1803,3 +1803,99 @@ Public Class File
         End Set
     End Property
 End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "2.0.50727.1432"),  _
+ System.SerializableAttribute(),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code"),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://www.zenfolio.com/api")>  _
+Public Class User
+    
+    Private loginNameField As String
+    
+    '''<remarks/>
+    Public Property LoginName() As String
+        Get
+            Return Me.loginNameField
+        End Get
+        Set
+            Me.loginNameField = value
+        End Set
+    End Property
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "2.0.50727.1432"),  _
+ System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://www.zenfolio.com/api")>  _
+Public Enum PhotoSetType
+    
+    '''<remarks/>
+    Gallery
+    
+    '''<remarks/>
+    Collection
+End Enum
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "2.0.50727.1432"),  _
+ System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://www.zenfolio.com/api")>  _
+Public Enum ShiftOrder
+    
+    '''<remarks/>
+    UploadedAsc
+    
+    '''<remarks/>
+    UploadedDesc
+    
+    '''<remarks/>
+    TakenAsc
+    
+    '''<remarks/>
+    TakenDesc
+End Enum
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "2.0.50727.1432"),  _
+ System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://www.zenfolio.com/api")>  _
+Public Enum AccessType
+    
+    '''<remarks/>
+    [Private]
+    
+    '''<remarks/>
+    [Public]
+    
+    '''<remarks/>
+    UserList
+    
+    '''<remarks/>
+    Password
+End Enum
+
+'''<remarks/>
+<System.FlagsAttribute(),  _
+ System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "2.0.50727.1432"),  _
+ System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://www.zenfolio.com/api")>  _
+Public Enum AccessMask
+    
+    '''<remarks/>
+    None = 0
+End Enum
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "2.0.50727.1432"),  _
+ System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://www.zenfolio.com/api")>  _
+Public Enum SortOrder
+    
+    '''<remarks/>
+    [Date]
+    
+    '''<remarks/>
+    Popularity
+End Enum
