@@ -18,7 +18,11 @@ Public Class UploadTo
     Dim gb As Group
 
     If grp Is Nothing Then Exit Sub
-    If parent Is Nothing Then parent = tvGroups.Nodes.Add("Main Gallery")
+    If parent Is Nothing Then
+      ' The top node is the account's top group, so it carries the "Group" tag too.
+      parent = tvGroups.Nodes.Add("Main Gallery")
+      parent.Tag = "Group"
+    End If
 
     For Each elem In grp.Elements
       If TypeOf (elem) Is Group Then

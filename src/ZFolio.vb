@@ -282,20 +282,18 @@ Public Class ZFolio
         End If
         Dim a As Integer
         Dim f As String
-        ' Old slots are deleted only when the list is empty. Otherwise the save below overwrites
-        ' slots 0 to Count-1 by item index.
-        If lvImages.Items.Count = 0 Then
-            a = 0
+        ' Old slots are always deleted, so files removed or uploaded since the last save do not
+        ' come back. The save below then writes slots 0 to Count-1 by item index.
+        a = 0
+        f = ReadFromRegistry(a)
+        'Clear the saved upload queue
+        While f <> ""
+            DeleteFromRegistry(a)
+            DeleteFromRegistry(a & "-URL")
+            DeleteFromRegistry(a & "-Gallery")
+            a += 1
             f = ReadFromRegistry(a)
-            'Clear Upload queue if all files are uploaded
-            While f <> ""
-                DeleteFromRegistry(a)
-                DeleteFromRegistry(a & "-URL")
-                DeleteFromRegistry(a & "-Gallery")
-                a += 1
-                f = ReadFromRegistry(a)
-            End While
-        End If
+        End While
         'Save Upload Queue
         ' Loop through the items in the listview.
         If ReadFromRegistry("SaveQueue") Then
@@ -437,18 +435,19 @@ Public Class ZFolio
     End Sub
 
     Private Sub SetAsADefaultGalleryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetAsADefaultGalleryToolStripMenuItem.Click
-        Dim n As TreeNode = tvGallery.SelectedNode
+        ' The right-clicked node, which tvGallery_NodeMouseClick stored on the menu.
+        Dim n As TreeNode = cmGallery.Tag
         WriteToRegistry("DefaultGallery", n.Text)
         WriteToRegistry("DefaultUploadURL", n.Tag)
         DefaultGallery = n.Text
         _uploadurl = n.Tag
-        'Set default gallery font to boldface
-        Dim DefaultFont As Font
-        DefaultFont = New Font(Me.tvGallery.Font, FontStyle.Bold)
-        tvGallery.SelectedNode.NodeFont = DefaultFont
         ' tvGallery.Tag holds the previous default node, and its font goes back to the tree font.
         Dim onode As TreeNode = tvGallery.Tag
         If onode IsNot Nothing Then onode.NodeFont = tvGallery.Font
+        'Set default gallery font to boldface
+        Dim DefaultFont As Font
+        DefaultFont = New Font(Me.tvGallery.Font, FontStyle.Bold)
+        n.NodeFont = DefaultFont
         'Set selected node tag in treeview
         tvGallery.Tag = n
     End Sub
@@ -685,13 +684,13 @@ Public Class ZFolio
         WriteToRegistry("DefaultUploadURL", e.Node.Tag)
         DefaultGallery = e.Node.Text
         _uploadurl = e.Node.Tag
+        Dim onode As TreeNode = tvGallery.Tag
+        If onode IsNot Nothing Then onode.NodeFont = tvGallery.Font
         'Set default gallery font to boldface
         Dim DefaultFont As Font
         DefaultFont = New Font(Me.tvGallery.Font, FontStyle.Bold)
         e.Node.NodeFont = DefaultFont
         'Set selected node tag in treeview
-        Dim onode As TreeNode = tvGallery.Tag
-        If onode IsNot Nothing Then onode.NodeFont = tvGallery.Font
         tvGallery.Tag = e.Node
     End Sub
     Private Sub bgUpload_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles bgUpload.ProgressChanged
