@@ -816,7 +816,13 @@ Public Class ZFolio
     End Sub
 
     Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
-        System.Diagnostics.Process.Start(System.Windows.Forms.Application.StartupPath + "\UserGuide.htm")
+        ' Mono's shell execute does not hand a document to the desktop's opener, so on Unix the
+        ' guide goes to xdg-open itself.
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            System.Diagnostics.Process.Start("xdg-open", """" & IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "UserGuide.htm") & """")
+        Else
+            System.Diagnostics.Process.Start(System.Windows.Forms.Application.StartupPath + "\UserGuide.htm")
+        End If
     End Sub
 
 

@@ -123,7 +123,7 @@ Module PhotoService
                     Throw New ApplicationException("Operation " & operation & " is not served by this stand-in")
             End Select
         Catch ex As ApplicationException
-            Respond(context, 500, "<soap:Fault><faultcode>soap:Client</faultcode><faultstring>" & System.Security.SecurityElement.Escape(ex.Message) & "</faultstring></soap:Fault>")
+            Respond(context, 500, "<soap:Fault><faultcode>soap:Client</faultcode><faultstring>" & System.Security.SecurityElement.Escape(ex.Message) & "</faultstring><detail /></soap:Fault>")
             Exit Sub
         End Try
         Dim body As New StringWriter
