@@ -136,22 +136,32 @@ End Module
 ''' <summary>
 ''' Answers the dialogs the program opens, in order, as a user would: each step waits for a form of
 ''' the named type (MessageBoxForm for a MsgBox) and acts on it. The message texts seen are kept.
+''' A timer does not tick again while its own handler runs, so each answer starts another one
+''' for the dialogs that the answer itself opens.
 ''' </summary>
 Public Class Dialogs
     Implements IDisposable
 
     Private ReadOnly steps As New Queue(Of KeyValuePair(Of String, Action(Of Form)))
-    Private WithEvents timer As New Timer With {.Interval = 50}
+    Private ReadOnly timers As New List(Of Timer)
     Public ReadOnly Messages As New List(Of String)
 
     Public Function Answer(ByVal formType As String, ByVal action As Action(Of Form)) As Dialogs
         steps.Enqueue(New KeyValuePair(Of String, Action(Of Form))(formType, action))
-        timer.Start()
+        If timers.Count = 0 Then StartTimer()
         Return Me
     End Function
 
+    Private Sub StartTimer()
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, AddressOf Tick
+        timers.Add(timer)
+        timer.Start()
+    End Sub
+
     ''' <summary>
-    ''' A MsgBox, answered with the button that gives the result.
+    ''' A MsgBox, answered with the button labelled with the result ("Yes", "No", "Cancel", "OK"):
+    ''' Mono's message box buttons do not all carry their own DialogResult.
     ''' </summary>
     Public Function Message(ByVal result As DialogResult) As Dialogs
         Return Answer("MessageBoxForm", Sub(f) Click(f, result))
@@ -159,12 +169,12 @@ Public Class Dialogs
 
     Public Shared Sub Click(ByVal f As Form, ByVal result As DialogResult)
         For Each c As Control In f.Controls
-            If TypeOf c Is Button AndAlso DirectCast(c, Button).DialogResult = result Then
+            If TypeOf c Is Button AndAlso c.Text.Replace("&", "") = result.ToString() Then
                 DirectCast(c, Button).PerformClick()
                 Exit Sub
             End If
         Next
-        f.DialogResult = result
+        Throw New InvalidOperationException("No " & result.ToString() & " button")
     End Sub
 
     Public ReadOnly Property Done As Boolean
@@ -173,13 +183,14 @@ Public Class Dialogs
         End Get
     End Property
 
-    Private Sub timer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles timer.Tick
+    Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
         If steps.Count = 0 Then Exit Sub
         For Each f As Form In Application.OpenForms
             If f.Visible AndAlso f.GetType().Name = steps.Peek().Key Then
                 If f.GetType().Name = "MessageBoxForm" Then
                     Messages.Add(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f))
                 End If
+                StartTimer()
                 steps.Dequeue().Value.Invoke(f)
                 Exit Sub
             End If
@@ -187,6 +198,8 @@ Public Class Dialogs
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        timer.Dispose()
+        For Each timer As Timer In timers
+            timer.Dispose()
+        Next
     End Sub
 End Class
