@@ -220,7 +220,7 @@ Public Class QueueTests
     Public Sub DuringAnUploadDropsAreRefusedAndClosingAsksWhetherToAbort()
         Dim ps As PhotoSet = NewGallery(True)
         ' Reading a named pipe waits for its writer, which keeps the upload going until released.
-        Dim pipe As String = Path.Combine(Path.GetDirectoryName(NewJpg("late.jpg", 10)), "pipe" & ps.Id & ".jpg")
+        Dim pipe As String = Path.Combine(Path.GetDirectoryName(NewJpg("late.jpg", 10)), "pipe" & Guid.NewGuid().ToString("N") & ".jpg")
         Process.Start("mkfifo", """" & pipe & """").WaitForExit()
         Dim f As ZFolio = StartProgram(pipe)
         Using d As New Dialogs
@@ -245,7 +245,7 @@ Public Class QueueTests
             f.Close()
             Assert.True(d.Done)
             Assert.True(f.IsDisposed OrElse Not f.Visible)
-            Assert.Equal(1, Count(ps.Title))
+            Assert.True(Count(ps.Title) = 1, f.tbUploadLog.Text)
         End Using
     End Sub
 End Class
