@@ -178,6 +178,7 @@ Partial Class ZFolio
         Me.tvGallery.HideSelection = False
         Me.tvGallery.Location = New System.Drawing.Point(12, 45)
         Me.tvGallery.Name = "tvGallery"
+        Me.tvGallery.ShowNodeToolTips = True
         Me.tvGallery.Size = New System.Drawing.Size(214, 316)
         Me.tvGallery.TabIndex = 1
         '

@@ -594,7 +594,7 @@ Public Class ZFolio
                 Dim req As System.Net.HttpWebRequest = System.Net.WebRequest.Create(BuildUrl(fi, qi.UploadURL))
                 ' With buffering off, ContentLength must be set before GetRequestStream, and the
                 ' body written must be exactly that many bytes. A cancel inside the loop below
-                ' stops writing partway through the file.
+                ' stops writing partway through the file and aborts the request.
                 req.AllowWriteStreamBuffering = False
                 req.Method = "POST"
                 req.Headers.Add("X-Zenfolio-Token", zfs.token)
@@ -615,6 +615,9 @@ Public Class ZFolio
                         reqStream.Write(buffer, 0, bytesRead)
                         bytesRead = fs.Read(buffer, 0, 1024)
                     End While
+                    ' A cancel leaves the loop with part of the file unsent: the request is aborted
+                    ' and the short body is taken as an error.
+                    If bytesRead > 0 Then req.Abort() : Throw New OperationCanceledException()
                 Catch ex As Exception
                     msg = "Error uploading " & fname & ": " & ex.Message
                     err = True

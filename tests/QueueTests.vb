@@ -33,6 +33,16 @@ Public Class QueueTests
         Return -1
     End Function
 
+    ''' <summary>
+    ''' A named pipe as a queued .jpg: reading it waits for its writer, which keeps the upload going
+    ''' until released.
+    ''' </summary>
+    Private Shared Function NewPipe() As String
+        Dim pipe As String = Path.Combine(Path.GetDirectoryName(NewJpg("late.jpg", 10)), "pipe" & Guid.NewGuid().ToString("N") & ".jpg")
+        Process.Start("mkfifo", """" & pipe & """").WaitForExit()
+        Return pipe
+    End Function
+
     <Fact>
     Public Sub CommandLineFilesAreQueuedAndUploadSendsThemToTheirGallery()
         Dim ps As PhotoSet = NewGallery(True)
@@ -53,8 +63,9 @@ Public Class QueueTests
             Assert.Equal(2, Count(ps.Title))
             Dim groupTitle As String = ps.Title.Replace("Gallery", "Group")
             Assert.Equal(2, Count(groupTitle))
-            ' The tree was refreshed with the new counts.
+            ' The tree was refreshed with the new counts, which it shows as each node's tip.
             Assert.Equal("Photos: 2", FindNode(f.tvGallery.Nodes, ps.Title).ToolTipText)
+            Assert.True(f.tvGallery.ShowNodeToolTips)
             Assert.False(f.bUpload.Enabled)
         End Using
     End Sub
@@ -219,9 +230,7 @@ Public Class QueueTests
     <Fact>
     Public Sub DuringAnUploadDropsAreRefusedAndClosingAsksWhetherToAbort()
         Dim ps As PhotoSet = NewGallery(True)
-        ' Reading a named pipe waits for its writer, which keeps the upload going until released.
-        Dim pipe As String = Path.Combine(Path.GetDirectoryName(NewJpg("late.jpg", 10)), "pipe" & Guid.NewGuid().ToString("N") & ".jpg")
-        Process.Start("mkfifo", """" & pipe & """").WaitForExit()
+        Dim pipe As String = NewPipe()
         Dim f As ZFolio = StartProgram(pipe)
         Using d As New Dialogs
             f.bUpload.PerformClick()
@@ -246,6 +255,27 @@ Public Class QueueTests
             Assert.True(d.Done)
             Assert.True(f.IsDisposed OrElse Not f.Visible)
             Assert.True(Count(ps.Title) = 1, f.tbUploadLog.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CancelDuringAFileStopsItAtOnceAndKeepsItAndTheRestQueued()
+        Dim ps As PhotoSet = NewGallery(True)
+        Dim pipe As String = NewPipe(), after As String = NewJpg("after" & ps.Id & ".jpg", 10)
+        ' The file has more to send after the cancel: its writer, another process (so that Mono's
+        ' own sharing check does not come between them), holds it open until then.
+        Dim writer As Process = Process.Start(New ProcessStartInfo("sh", "-c 'exec 3>""$0""; echo opened; read x; head -c 4096 /dev/zero >&3' """ & pipe & """") With {
+            .UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
+        Dim opened As Task(Of String) = writer.StandardOutput.ReadLineAsync()
+        Using f As ZFolio = StartProgram(pipe, after)
+            f.bUpload.PerformClick()
+            Pump(Function() opened.IsCompleted)
+            f.bCancel.PerformClick()
+            writer.StandardInput.WriteLine()
+            ' Pump gives up long before the request would time out.
+            Pump(Function() Not f.bgUpload.IsBusy AndAlso f.lvImages.Enabled)
+            Assert.Equal({pipe, after}, f.lvImages.Items.Cast(Of ListViewItem).Select(Function(i) i.Name).ToArray())
+            Assert.False(IO.File.Exists(Path.Combine(ServiceFixture.Photos, Path.GetFileName(after))))
         End Using
     End Sub
 End Class
