@@ -1,7 +1,7 @@
 ' A stand-in for the photo service, for running and testing ZFolio on this machine. It serves,
 ' on 127.0.0.1, the SOAP operations that ZFolio calls and the upload address of each gallery,
-' for one account that it keeps in memory, starting from an empty top group. Uploaded files are
-' kept in a folder.
+' for one account. Uploaded files and the account (account.xml: its groups, galleries and photo
+' counts) are kept in a folder, so they outlast a stop; a new folder starts an empty top group.
 '
 ' Usage: PhotoService.exe PORT LOGINNAME PASSWORD FOLDER
 Imports System.IO
@@ -19,14 +19,26 @@ Module PhotoService
     Dim parentOf As New Dictionary(Of GroupElement, Group)
     Dim byId As New Dictionary(Of Integer, GroupElement)
     Dim lastId As Integer
+    Dim accountFile As String
 
     Sub Main(ByVal args() As String)
         loginName = args(1)
         password = args(2)
         folder = args(3)
         Directory.CreateDirectory(folder)
-        top = New Group With {.Title = "Main Gallery", .Owner = loginName}
-        Add(top, Nothing)
+        accountFile = Path.Combine(folder, "account.xml")
+        If IO.File.Exists(accountFile) Then
+            Using reader As FileStream = IO.File.OpenRead(accountFile)
+                Dim kept As Account = New XmlSerializer(GetType(Account)).Deserialize(reader)
+                top = kept.Top
+                lastId = kept.LastId
+            End Using
+            Index(top)
+        Else
+            top = New Group With {.Title = "Main Gallery", .Owner = loginName}
+            Add(top, Nothing)
+            Save()
+        End If
         Dim listener As New HttpListener
         listener.Prefixes.Add("http://127.0.0.1:" & args(0) & "/")
         listener.Start()
@@ -69,6 +81,25 @@ Module PhotoService
         parentOf(element) = parent
         parent.Elements = parent.Elements.Concat({element}).ToArray()
         If TypeOf element Is Group Then parent.SubGroupCount += 1 Else parent.GalleryCount += 1
+    End Sub
+
+    ''' <summary>
+    ''' Finds again, for a group loaded from the folder, each element by its id and its parent.
+    ''' </summary>
+    Private Sub Index(ByVal g As Group)
+        byId(g.Id) = g
+        For Each element As GroupElement In g.Elements
+            parentOf(element) = g
+            byId(element.Id) = element
+            If TypeOf element Is Group Then Index(element)
+        Next
+    End Sub
+
+    Private Sub Save()
+        Using writer As FileStream = IO.File.Create(accountFile)
+            Dim serializer As New XmlSerializer(GetType(Account))
+            serializer.Serialize(writer, New Account With {.Top = top, .LastId = lastId})
+        End Using
     End Sub
 
     Private Function ParentGroup(ByVal id As Integer) As Group
@@ -118,6 +149,7 @@ Module PhotoService
                     element.Title = arg("updater").SelectSingleNode("zf:Title", ns)?.InnerText
                     element.Owner = loginName
                     Add(element, parent)
+                    Save()
                     result = element
                 Case Else
                     Throw New ApplicationException("Operation " & operation & " is not served by this stand-in")
@@ -167,8 +199,18 @@ Module PhotoService
                 DirectCast(element, Group).PhotoCount += 1
             End While
             lastId += 1
+            Save()
             Dim bytes() As Byte = Text.Encoding.UTF8.GetBytes(lastId.ToString())
             response.OutputStream.Write(bytes, 0, bytes.Length)
         End If
     End Sub
 End Module
+
+''' <summary>
+''' The account as kept in the folder: its top group, with everything under it, and the last id
+''' given, which new ids go on from.
+''' </summary>
+Public Class Account
+    Public Top As Group
+    Public LastId As Integer
+End Class

@@ -19,7 +19,7 @@ Public Class ServiceFixture
 
     Public Sub New()
         Dim port As Integer = FreePort()
-        Photos = Path.Combine(Path.GetTempPath(), "zfolio-photos-" & port)
+        Photos = Path.Combine(Path.GetTempPath(), "zfolio-photos-" & Guid.NewGuid().ToString("N"))
         Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PhotoService.exe")
         service = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" {1} {2} {3} ""{4}""", exe, port, LoginName, Password, Photos)) With {.UseShellExecute = False})
         Url = "http://127.0.0.1:" & port & "/api"
