@@ -2,6 +2,7 @@
 ' on 127.0.0.1, the SOAP operations that ZFolio calls and the upload address of each gallery,
 ' for one account. Uploaded files and the account (account.xml: its groups, galleries and photo
 ' counts) are kept in a folder, so they outlast a stop; a new folder starts an empty top group.
+' An upload cut short (a cancel aborts its request) is neither kept nor counted.
 '
 ' Usage: PhotoService.exe PORT LOGINNAME PASSWORD FOLDER
 Imports System.IO
@@ -178,7 +179,8 @@ Module PhotoService
 
     ''' <summary>
     ''' POST /upload/GALLERYID?filename=NAME with the token header and the file as body: keeps the
-    ''' file, counts the photo in the gallery and every group above it, and answers its id.
+    ''' file, counts the photo in the gallery and every group above it, and answers its id. A body
+    ''' shorter than its Content-Length (a cancelled upload) is not kept and not counted.
     ''' </summary>
     Private Sub Upload(ByVal context As HttpListenerContext)
         Dim id As Integer
@@ -188,10 +190,18 @@ Module PhotoService
         ElseIf Not Integer.TryParse(context.Request.Url.AbsolutePath.Substring(8), id) OrElse Not byId.ContainsKey(id) OrElse Not TypeOf byId(id) Is PhotoSet Then
             response.StatusCode = 404
         Else
-            Dim name As String = Path.GetFileName(context.Request.QueryString("filename"))
-            Using file As FileStream = IO.File.Create(Path.Combine(folder, name))
+            Dim name As String = Path.Combine(folder, Path.GetFileName(context.Request.QueryString("filename")))
+            Dim whole As Boolean
+            Using file As FileStream = IO.File.Create(name)
                 context.Request.InputStream.CopyTo(file)
+                whole = file.Length = context.Request.ContentLength64
             End Using
+            ' An aborted request ends its body early without an error: a short body is no photo.
+            If Not whole Then
+                IO.File.Delete(name)
+                response.StatusCode = 400
+                Return
+            End If
             Dim element As GroupElement = byId(id)
             DirectCast(element, PhotoSet).PhotoCount += 1
             While parentOf.ContainsKey(element)
