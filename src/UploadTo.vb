@@ -41,11 +41,11 @@ Public Class UploadTo
   End Sub
 
   ''' <summary>
-  ''' Runs on every way of closing (Close button, double-click or title bar), so whatever is
-  ''' selected at that moment is saved.
+  ''' Runs on every way of closing (Close button, double-click or title bar), so the gallery
+  ''' chosen by then is saved; closed with none chosen, the saved default stays.
   ''' </summary>
   Private Sub UploadTo_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
-    If cbMakeDefault.Checked = True Then
+    If cbMakeDefault.Checked = True And Gallery <> "" Then
       WriteToRegistry("DefaultGallery", Gallery)
       WriteToRegistry("DefaultUploadURL", UploadURL)
     End If

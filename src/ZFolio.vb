@@ -252,6 +252,11 @@ Public Class ZFolio
         uploadsuccess = New Collection
         If nodisturb And uploadimmediate Then notify.Visible = True
         If uploadimmediate And FileList.Count > 0 Then
+            ' As the Upload button does, the queue and the buttons wait for the upload to end.
+            lvImages.Enabled = False
+            tvGallery.Enabled = False
+            bUpload.Enabled = False
+            bCancel.Enabled = True
             bgUpload.RunWorkerAsync(FileList)
         End If
     End Sub
@@ -259,7 +264,10 @@ Public Class ZFolio
         Dim response As MsgBoxResult
         If preventclose Then
             If nodisturb Then
+                ' The window goes to the tray icon and the upload goes on, so the close is cancelled.
+                notify.Visible = True
                 Me.Hide()
+                e.Cancel = True
             Else
                 response = MsgBox("Upload is in progress. Do you wish to abort upload?" & vbCrLf & "Program will close after upload is finished if you click No", MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel, "Zenfolio Dropbox")
                 If response = MsgBoxResult.Cancel Then
@@ -389,7 +397,8 @@ Public Class ZFolio
 
     Private Sub tvGallery_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles tvGallery.DragDrop
         Dim n As TreeNode = tvGallery.GetNodeAt(tvGallery.PointToClient(New Point(e.X, e.Y)))
-        If Not bgUpload.IsBusy And n IsNot Nothing Then
+        ' Only a gallery node takes files: a group's Tag is its Id, not an upload address.
+        If Not bgUpload.IsBusy AndAlso n IsNot Nothing AndAlso n.ContextMenuStrip Is cmGallery Then
             Dim s() As String
             s = e.Data.GetData(DataFormats.FileDrop)
             For Each filename As String In s
@@ -428,8 +437,8 @@ Public Class ZFolio
             e.Node.ContextMenuStrip.Show(tvGallery, e.Location)
 
         End If
-        ' The leaf test is by child count, not node type.
-        If e.Button = Windows.Forms.MouseButtons.Left And e.Node.GetNodeCount(True) = 0 Then
+        ' Only a gallery node sets the upload URL; an empty group is a leaf too, but its Tag is its Id.
+        If e.Button = Windows.Forms.MouseButtons.Left And e.Node.ContextMenuStrip Is cmGallery Then
             _uploadurl = e.Node.Tag
         End If
     End Sub
@@ -517,7 +526,7 @@ Public Class ZFolio
 
     Private Sub lvImages_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lvImages.DragDrop
         ' UploadURL() may show the gallery chooser before the drop is accepted.
-        If Not bgUpload.IsBusy And UploadURL() <> "" Then
+        If Not bgUpload.IsBusy AndAlso UploadURL() <> "" Then
             Dim a As String
             Dim s() As String
             s = e.Data.GetData(DataFormats.FileDrop)
@@ -529,7 +538,7 @@ Public Class ZFolio
             Next
         Else
             Dim msg As String = ""
-            If UploadURL() = "" Then msg = "Default gallery not set. Please set default gallery before dropping files onto queue" & vbCrLf & "Otherwise drop files onto the gallery on the left"
+            If _uploadurl = "" Then msg = "Default gallery not set. Please set default gallery before dropping files onto queue" & vbCrLf & "Otherwise drop files onto the gallery on the left"
             If bgUpload.IsBusy Then msg &= vbCrLf & "Upload in progress. please wait while upload is finished and then drop files"
             MsgBox(msg, MsgBoxStyle.Information)
         End If
@@ -578,7 +587,9 @@ Public Class ZFolio
         Dim fname As String
         Dim current As String
         Dim msg As String = ""
-        log.Add("Total Files: " & flist.Count & vbCrLf & "Uploading file " & i + 1 & " of " & flist.Count)
+        SyncLock log
+            log.Add("Total Files: " & flist.Count & vbCrLf & "Uploading file " & i + 1 & " of " & flist.Count)
+        End SyncLock
         bg.ReportProgress(0)
         For Each qi As QueueItem In flist
             ' Cancellation is checked before each file and again for every chunk below.
@@ -639,6 +650,8 @@ Public Class ZFolio
                         Dim reader As TextReader = New StreamReader(myWebResponse.GetResponseStream)
                         Dim responseString As String
                         responseString = reader.ReadToEnd()
+                        reader.Close()
+                        myWebResponse.Close()
                         msg = "File " & fname & " uploaded. "
                         ' The stored value is the full path, which is also the item key given in
                         ' QueueFile. RunWorkerCompleted removes finished items by looking up that
@@ -654,7 +667,9 @@ Public Class ZFolio
             ' value count files processed, not files uploaded.
             i += 1
             current = vbCrLf & "Uploading file " & i + 1 & " of " & flist.Count
-            log.Add(msg & current)
+            SyncLock log
+                log.Add(msg & current)
+            End SyncLock
 
             ' VB "/" divides as floating point, and the result is rounded to Integer when passed.
             ' For example, with 3 files, 1 gives 33.33 -> 33, 2 gives 66.67 -> 67 and 3 gives 100.
@@ -666,11 +681,17 @@ Public Class ZFolio
 
     Private Sub bgUpload_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgUpload.DoWork
         Dim bg As BackgroundWorker = sender
-        cmNotifyCancel.Enabled = True
+        ' The controls belong to the UI thread: once the window exists, they are changed there.
+        Dim start As MethodInvoker = Sub()
+                                         cmNotifyCancel.Enabled = True
+                                         notify.ContextMenuStrip = cmNotify
+                                         pbStatus.Value = 0
+                                     End Sub
         preventclose = True
-        notify.ContextMenuStrip = cmNotify
-        pbStatus.Value = 0
-        log.Clear()
+        If Me.InvokeRequired Then Me.Invoke(start) Else start()
+        SyncLock log
+            log.Clear()
+        End SyncLock
         uploadsuccess.Clear()
 
         ' The argument is a Collection of QueueItem.
@@ -683,6 +704,8 @@ Public Class ZFolio
     End Sub
 
     Private Sub tvGallery_NodeMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs) Handles tvGallery.NodeMouseDoubleClick
+        ' Only a gallery can be the default: a group's Tag is its Id, not an upload address.
+        If e.Node.ContextMenuStrip IsNot cmGallery Then Exit Sub
         WriteToRegistry("DefaultGallery", e.Node.Text)
         WriteToRegistry("DefaultUploadURL", e.Node.Tag)
         DefaultGallery = e.Node.Text
@@ -703,13 +726,16 @@ Public Class ZFolio
         notify.ShowBalloonTip(5000, "Zenfolio Dropbox", "Uploading: " & e.ProgressPercentage & "% complete", ToolTipIcon.Info)
         pbStatus.Value = e.ProgressPercentage
         t = ""
-        For Each a In log
-            If t = "" Then
-                t = a
-            Else
-                t += vbCrLf & a
-            End If
-        Next
+        ' The worker adds to the log while this reads it.
+        SyncLock log
+            For Each a In log
+                If t = "" Then
+                    t = a
+                Else
+                    t += vbCrLf & a
+                End If
+            Next
+        End SyncLock
         SetText(t)
     End Sub
 

@@ -89,6 +89,7 @@ Public Class GalleryTests
         client.LoginPlain(ServiceFixture.LoginName, ServiceFixture.Password)
         Dim psA As PhotoSet = client.CreatePhotoSet(0, PhotoSetType.Gallery, New PhotoSetUpdater With {.Title = a})
         Dim psB As PhotoSet = client.CreatePhotoSet(0, PhotoSetType.Gallery, New PhotoSetUpdater With {.Title = b})
+        Dim group As Group = client.CreateGroup(0, New GroupUpdater With {.Title = Unique("Not a gallery")})
         Using f As ZFolio = StartProgram()
             Dim nodeA As TreeNode = FindNode(f.tvGallery.Nodes, a)
             Dim nodeB As TreeNode = FindNode(f.tvGallery.Nodes, b)
@@ -101,6 +102,10 @@ Public Class GalleryTests
             ' Double-clicking the default again keeps it bold.
             UserDoes(f.tvGallery, "OnNodeMouseDoubleClick", NodeClick(nodeA, MouseButtons.Left, 2))
             Assert.True(nodeA.NodeFont.Bold)
+            ' A group is no gallery: double-clicking it leaves the default as it was.
+            UserDoes(f.tvGallery, "OnNodeMouseDoubleClick", NodeClick(FindNode(f.tvGallery.Nodes, group.Title), MouseButtons.Left, 2))
+            Assert.True(nodeA.NodeFont.Bold)
+            Assert.Equal(psA.UploadUrl, ReadFromRegistry("DefaultUploadURL"))
 
             ' The menu acts on the right-clicked gallery, not on the selected one.
             f.tvGallery.SelectedNode = nodeA

@@ -95,6 +95,17 @@ Public Class QueueTests
             Assert.Equal("saved" & ps.Id & ".jpg", f.lvImages.Items(0).Text)
             Assert.Equal(1, Count(ps.Title))
         End Using
+
+        ' While the upload at start goes on, the queue and the Upload button wait for it.
+        Dim pipe As String = NewPipe()
+        NewGallery(False, "UploadImmediate", True, "DefaultGallery", ps.Title, "DefaultUploadURL", ps.UploadUrl)
+        Using f As ZFolio = StartProgram(pipe)
+            Pump(Function() f.bgUpload.IsBusy)
+            Assert.False(f.bUpload.Enabled)
+            Assert.False(f.lvImages.Enabled)
+            Call New Threading.Thread(Sub() IO.File.OpenWrite(pipe).Close()).Start()
+            Pump(Function() Not f.bgUpload.IsBusy AndAlso f.lvImages.Enabled AndAlso f.lvImages.Items.Count = 0)
+        End Using
     End Sub
 
     <Fact>
@@ -111,6 +122,22 @@ Public Class QueueTests
                 f.OpenToolStripMenuItem.PerformClick()
                 Assert.True(f.Visible)
             End Using
+        End Using
+
+        ' Closing the window during an upload sends it to the tray, and the upload goes on.
+        NewGallery(True, "Nodisturb", True)
+        Dim pipe As String = NewPipe()
+        Using f As ZFolio = StartProgram(pipe)
+            f.bUpload.PerformClick()
+            Pump(Function() f.cmNotifyCancel.Enabled)
+            f.Close()
+            Assert.False(f.IsDisposed)
+            Assert.False(f.Visible)
+            Assert.True(f.notify.Visible)
+            Call New Threading.Thread(Sub() IO.File.OpenWrite(pipe).Close()).Start()
+            Pump(Function() Not f.bgUpload.IsBusy AndAlso f.lvImages.Items.Count = 0)
+            f.ExitToolStripMenuItem1.PerformClick()
+            Assert.True(f.IsDisposed)
         End Using
     End Sub
 
@@ -138,6 +165,14 @@ Public Class QueueTests
     Public Sub WithoutADefaultTheChooserTakesOnlyAGalleryAndSavesItAsTheDefault()
         Dim ps As PhotoSet = NewGallery(False)
         Using f As ZFolio = StartProgram(), d As New Dialogs
+            ' Closed with no gallery chosen, the chooser queues nothing and saves no default.
+            d.Answer("UploadTo", Sub(form) form.Close()).Message(DialogResult.OK)
+            UserDoes(f.lvImages, "OnDragDrop", FileDrop(NewJpg("unchosen.jpg", 10)))
+            Assert.True(d.Done)
+            Assert.Contains("Default gallery not set", d.Messages(0))
+            Assert.Equal(0, f.lvImages.Items.Count)
+            Assert.Null(ReadFromRegistry("DefaultGallery"))
+
             d.Answer("UploadTo", Sub(form)
                                      Dim u As UploadTo = form
                                      Dim top As TreeNode = u.tvGroups.Nodes(0)
@@ -152,8 +187,8 @@ Public Class QueueTests
             d.Message(DialogResult.OK).Message(DialogResult.OK)
             UserDoes(f.lvImages, "OnDragDrop", FileDrop(NewJpg("chosen.jpg", 10)))
             Assert.True(d.Done)
-            Assert.Contains("You must select a Gallery", d.Messages(0))
             Assert.Contains("You must select a Gallery", d.Messages(1))
+            Assert.Contains("You must select a Gallery", d.Messages(2))
             Assert.Equal(ps.Title, f.lvImages.Items(0).SubItems(2).Text)
             Assert.EndsWith(vbCrLf & ps.UploadUrl, f.lvImages.Items(0).Tag)
         End Using
@@ -166,6 +201,10 @@ Public Class QueueTests
         Dim ps As PhotoSet = NewGallery(False)
         Using f As ZFolio = StartProgram()
             Dim node As TreeNode = FindNode(f.tvGallery.Nodes, ps.Title)
+            ' Dropped on the gallery's group, the files are not queued: a group has no upload address.
+            Dim g As Point = f.tvGallery.PointToScreen(New Point(node.Parent.Bounds.X + 3, node.Parent.Bounds.Y + 3))
+            UserDoes(f.tvGallery, "OnDragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, {NewJpg("on group.jpg", 10)}), 0, g.X, g.Y, DragDropEffects.Copy, DragDropEffects.Copy))
+            Assert.Equal(0, f.lvImages.Items.Count)
             Dim p As Point = f.tvGallery.PointToScreen(New Point(node.Bounds.X + 3, node.Bounds.Y + 3))
             Dim drop As New DragEventArgs(New DataObject(DataFormats.FileDrop, {NewJpg("on gallery.jpg", 10), NewJpg("on gallery.gif", 10)}), 0, p.X, p.Y, DragDropEffects.Copy, DragDropEffects.Copy)
             UserDoes(f.tvGallery, "OnDragDrop", drop)
