@@ -175,8 +175,6 @@ Public Class ZFolio
         ' Add any initialization after the InitializeComponent() call.
         Dim uname As String
         Dim pw() As Byte
-        Dim tfile As String
-        Dim fs As FileStream
         If My.Application.CommandLineArgs.Count > 0 Then
             ' With "Options" as the first argument, only the settings dialog runs, then the
             ' process ends.
@@ -527,7 +525,6 @@ Public Class ZFolio
     Private Sub lvImages_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lvImages.DragDrop
         ' UploadURL() may show the gallery chooser before the drop is accepted.
         If Not bgUpload.IsBusy AndAlso UploadURL() <> "" Then
-            Dim a As String
             Dim s() As String
             s = e.Data.GetData(DataFormats.FileDrop)
             For Each filename As String In s
@@ -795,7 +792,6 @@ Public Class ZFolio
         ' The refresh picks up new photo counts and reapplies the bold default.
         LoadGroups()
         Dim f As Object
-        Dim i As Integer
         Dim li As ListViewItem
         'Remove uploaded items from queue
         For Each f In uploadsuccess
