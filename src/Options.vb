@@ -5,10 +5,10 @@ Public Class Options
 
         tbzUsername.Text = ReadFromRegistry("Username")
         Dim savedPassword As Byte() = ReadFromRegistry("Password")
-        If savedPassword IsNot Nothing Then tbzPassword.Text = Encoding.UTF8.GetString(ReadFromRegistry("Password"))
+        If savedPassword IsNot Nothing Then tbzPassword.Text = Encoding.UTF8.GetString(savedPassword)
         tbpUsername.Text = ReadFromRegistry("ProxyUsername")
         Dim savedProxyPassword As Byte() = ReadFromRegistry("ProxyPassword")
-        If savedProxyPassword IsNot Nothing Then tbpPassword.Text = Encoding.UTF8.GetString(ReadFromRegistry("ProxyPassword"))
+        If savedProxyPassword IsNot Nothing Then tbpPassword.Text = Encoding.UTF8.GetString(savedProxyPassword)
         tbpServer.Text = ReadFromRegistry("ProxyServer")
         cProxy.Checked = ReadFromRegistry("Proxy")
         cImmediate.Checked = ReadFromRegistry("UploadImmediate")

@@ -117,7 +117,7 @@ Public Class ZFolio
         upw = ReadFromRegistry("ProxyPassword")
         usn = ReadFromRegistry("ProxyUsername")
         ' A missing password becomes an empty string. The username may be Nothing.
-        If upw IsNot Nothing Then pw = System.Text.Encoding.UTF8.GetString(ReadFromRegistry("ProxyPassword"))
+        If upw IsNot Nothing Then pw = System.Text.Encoding.UTF8.GetString(upw)
         ps = ReadFromRegistry("ProxyServer")
         zfs.Proxy = New System.Net.WebProxy(ps)
         zfs.Proxy.Credentials = New System.Net.NetworkCredential(usn, pw)
