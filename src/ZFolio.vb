@@ -215,14 +215,14 @@ Public Class ZFolio
         Dim FileList As New Collection
         Dim a As Integer
         Dim f As String
-        If My.Application.CommandLineArgs.Count > 0 Then
-            For a = 0 To My.Application.CommandLineArgs.Count - 1
+        If args.Count > 0 Then
+            For a = 0 To args.Count - 1
                 Dim qi As New QueueItem
-                qi.FileName = My.Application.CommandLineArgs.Item(a)
+                qi.FileName = args.Item(a)
                 ' Command-line files take the default URL as it is at startup.
                 qi.UploadURL = _uploadurl
                 FileList.Add(qi)
-                QueueFile(My.Application.CommandLineArgs.Item(a))
+                QueueFile(args.Item(a))
             Next
         End If
 
