@@ -45,7 +45,7 @@ Public Class ZFolio
     ''' </summary>
     Public Sub AddGroup2Tree(ByVal grp As Group, Optional ByVal parent As TreeNode = Nothing)
         Dim p As TreeNode
-        Dim nDefault As TreeNode
+        Dim nGallery As TreeNode
         Dim DefaultFont As Font
         If parent Is Nothing Then
             p = tvGallery.Nodes.Add("Main Gallery")
@@ -65,20 +65,20 @@ Public Class ZFolio
             ElseIf TypeOf (e) Is PhotoSet Then
 
                 Dim ps As PhotoSet = DirectCast(e, PhotoSet)
-                nDefault = p.Nodes.Add(ps.UploadUrl, ps.Title)
-                nDefault.Tag = ps.UploadUrl
-                nDefault.ToolTipText = "Photos: " & ps.PhotoCount
-                nDefault.ContextMenuStrip = cmGallery
+                nGallery = p.Nodes.Add(ps.UploadUrl, ps.Title)
+                nGallery.Tag = ps.UploadUrl
+                nGallery.ToolTipText = "Photos: " & ps.PhotoCount
+                nGallery.ContextMenuStrip = cmGallery
                 If ps.Title = Me.DefaultGallery Then
                     DefaultFont = New Font(Me.tvGallery.Font, FontStyle.Bold)
-                    nDefault.NodeFont = DefaultFont
+                    nGallery.NodeFont = DefaultFont
                     ' Rebuilding the tree resets the current upload URL to the default gallery's
                     ' URL. This replaces any gallery picked earlier by a single click.
-                    _uploadurl = nDefault.Tag
+                    _uploadurl = nGallery.Tag
                     ' tvGallery.Tag remembers the bold default node so its font can be reset when
                     ' another default is chosen. If several galleries share the default title, all
                     ' turn bold and the last one wins.
-                    tvGallery.Tag = nDefault
+                    tvGallery.Tag = nGallery
                 End If
             End If
         Next
