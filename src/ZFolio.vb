@@ -840,7 +840,7 @@ Public Class ZFolio
         tvGallery.Enabled = Not bgUpload.IsBusy
     End Sub
 
-    Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
+    Private Sub UserGuideToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserGuideToolStripMenuItem.Click
         ' Mono's shell execute does not hand a document to the desktop's opener, so on Unix the
         ' guide goes to xdg-open itself.
         If Environment.OSVersion.Platform = PlatformID.Unix Then

@@ -76,7 +76,7 @@ Public Class StartTests
                 f.AboutToolStripMenuItem.PerformClick()
                 Assert.True(d.Done)
 
-                f.ToolStripMenuItem2.PerformClick()
+                f.UserGuideToolStripMenuItem.PerformClick()
                 Pump(Function() IO.File.Exists(opened) AndAlso IO.File.ReadAllText(opened) <> "")
                 Dim guide As String = IO.File.ReadAllText(opened).Trim()
                 Assert.Equal(IO.Path.Combine(Application.StartupPath, "UserGuide.htm"), guide)
